@@ -61,20 +61,20 @@ Partial Class HK_DepartmentCleaningRequest
             With GrdDepCleaning
                 Dim lblstatcleaning As Label
                 For i = 0 To .Rows.Count - 1
-                    lblstatcleaning = .Rows(i).Cells(7).FindControl("lblClStatu")
+                    lblstatcleaning = .Rows(i).Cells(6).FindControl("lblClStatu")
                     If lblstatcleaning.Text = "Pending" Then
-                        .Rows(i).Cells(7).Style.Add("color", "rgb(167, 5, 5)")
+                        .Rows(i).Cells(6).Style.Add("color", "rgb(167, 5, 5)")
                     End If
                 Next
             End With
             With GrdDepCleaning
                 Dim lblPri As Label
                 For i = 0 To .Rows.Count - 1
-                    lblPri = .Rows(i).Cells(6).FindControl("lblPriority")
+                    lblPri = .Rows(i).Cells(5).FindControl("lblPriority")
                     If lblPri.Text = "High" Then
-                        .Rows(i).Cells(6).Style.Add("color", "rgb(167, 5, 5)")
+                        .Rows(i).Cells(5).Style.Add("color", "rgb(167, 5, 5)")
                     Else
-                        .Rows(i).Cells(6).Style.Add("color", "green")
+                        .Rows(i).Cells(5).Style.Add("color", "green")
                     End If
                 Next
             End With

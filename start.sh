@@ -17,6 +17,7 @@ if [ ${#missing[@]} -gt 0 ]; then
 fi
 
 dotnet build src/App.vbproj
+(cd src && npm ci --no-audit --no-fund)
 
 pg_ctlcluster 15 main status >/dev/null 2>&1 || pg_ctlcluster 15 main start
 as_postgres() { runuser -u postgres -- psql -qtA "$@"; }
@@ -42,7 +43,7 @@ nginx -c "$RUN"/nginx.conf
 
 URL=http://127.0.0.1:$PORT/HK/DepartmentCleaningRequest.aspx
 for i in $(seq 60); do
-    curl -s -o /dev/null "http://127.0.0.1:$PORT/SignIn.aspx" && break
+    curl -sf -o /dev/null "http://127.0.0.1:$PORT/SignIn.aspx" && break
     sleep 1
 done
 echo "The page: $URL"

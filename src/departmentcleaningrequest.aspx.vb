@@ -138,6 +138,16 @@ Partial Class HK_DepartmentCleaningRequest
 
                     End If
 
+                Case "LocationCode"
+                    dtBlock = hrBLL.GetLocationDet(paramData("sFilter"))
+                    sMessage.AppendLine("<Ul>")
+                    For Each dr As DataRow In dtBlock.Rows
+                        sMessage.AppendLine("<li><a href=""javascript:InsertLocationDetails('" & dr("HLC_LOCATION").ToString.Replace("'", "\'") & "','" & dr("HLC_CODE") & "');"">" & Regex.Replace(dr("HLC_LOCATION").ToString, Regex.Escape(paramData("sFilter")), "<span style='color:red'>" + paramData("sFilter").ToString + "</span>", RegexOptions.IgnoreCase) & "</a></li>")
+                    Next
+                    If dtBlock.Rows.Count = 0 Then
+                        sMessage.AppendLine("<li><a><span style='color:red'>No Data Found</span></a></li>")
+                    End If
+                    sMessage.AppendLine("</Ul>")
 
             End Select
             str = sMessage.ToString

@@ -126,6 +126,19 @@ Public Class DepartmentCleaningRequestTests
     End Sub
 
     <Fact>
+    Public Sub LoadAjaxListsTheLocationsThatHoldTheTypedText()
+        Dim client As New PageClient("J7")
+        Dim locations As Func(Of String, String) =
+            Function(filter) client.CallMethod("LoadAjax", New Dictionary(Of String, String) From {{"Type", "LocationCode"}, {"sFilter", filter}, {"sNsCode", ""}})
+
+        Dim found As String = locations("lob")
+        Assert.Equal(1, Regex.Matches(found, "<li>").Count)
+        Assert.Contains("<a href=""javascript:InsertLocationDetails('MAIN LOBBY','HL01');"">MAIN <span style='color:red'>lob</span>BY</a>", found)
+
+        Assert.Contains("No Data Found", locations("ZZ"))
+    End Sub
+
+    <Fact>
     Public Sub AFailingPageMethodIsLoggedAndAnsweredWithZero()
         Dim client As New PageClient("J8")
         Dim log As String = Path.Combine(RepositoryRoot(), "src", "App_Data", "HouseKeeping.log")

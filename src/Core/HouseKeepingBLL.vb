@@ -50,6 +50,13 @@ Namespace Cylaza.Sysatro.CAS.Core
                         New NpgsqlParameter("bedcode", If(sBedCode, "")))
         End Function
 
+        ' Locations whose name holds sFilter.
+        Public Function GetLocationDet(ByVal sFilter As String) As DataTable
+            Return Fill("SELECT HLC_LOCATION AS ""HLC_LOCATION"", HLC_CODE AS ""HLC_CODE"" FROM HK_LOCATIONS " &
+                        " WHERE UPPER(HLC_LOCATION) LIKE '%' || UPPER(@filter) || '%' ORDER BY HLC_LOCATION",
+                        New NpgsqlParameter("filter", If(sFilter, "")))
+        End Function
+
         ' The code of a request of the same hospital still pending for the same location or bed, else "".
         Public Function SearchPreviousRequest(ByVal dto As CleaningRequestDto) As String
             Dim dt As DataTable = Fill("SELECT HKC_CODE FROM HK_CLEANING WHERE MH_CODE = @mhcode AND STATUS = 'P' " &

@@ -14,6 +14,9 @@
     <link rel="stylesheet" href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" />
     <link href="../CSS/jquery.datetimepicker.css" rel="stylesheet" type="text/css" />
     <link href="../CSS/jquery-DT-pagination.css" rel="stylesheet" type="text/css" />
+    <script src="../node_modules/jquery/dist/jquery.min.js" type="text/javascript"></script>
+    <script src="../node_modules/jquery-ui-dist/jquery-ui.min.js" type="text/javascript"></script>
+    <script src="js/DepartmentCleaningRequest.js" type="text/javascript"></script>
     <script type="text/ecmascript">
 
         var PageHeight = document.documentElement.clientHeight;
@@ -96,11 +99,11 @@
                             <tr>
                                 <td>
                                     <div id="PnCheckComplaint" random _action=nurse.resetTimeout();>
-                                        <div id="divpopup" style="display: none;">
                                             <div id="divAddDepReq">
                                                 <div id="ifrDepReqtopbtn" style="float: left; margin-left: 2%; width: 100%; height: 35px;">
                                                     <div id="divPatHeadNurNotePopup" style="float: left; margin-top: 2px; height: 33px;
                                                         margin-bottom: 1px; padding-top: 2px;">
+                                        <div id="divpopup" style="display: none;">
                                                         <div id="divPatInfoNurnotfPopup" style="float: left; width: auto; height: auto; font-size: 7pt;
                                                             margin-left: 0px;">
                                                             <input type="checkbox" id="chkLocation" runat="server" tabindex="3" checked="checked"
@@ -125,6 +128,7 @@
                                         <input type="checkbox" id="chkHighPriority" runat="server" tabindex="7" style="border-color: red;"
                                                                 value="F" />
                                                         </div>
+                                        </div>
                                                         <div id="footer" style="float: left; margin-top: 0px; height: auto; font-size: 7pt;
                                                             margin-bottom: 8px; width: 100%; margin-top: 9px; margin-left: 0%;">
                                                             <div id="divEMRAddDeptReq" style="float: left; margin-top: 0px; height: 10px; font-size: 7pt;
@@ -193,7 +197,6 @@
                                                     </div>
                                                 </div>
                                             </div>
-                                        </div>
                                     </div>
                                 </td>
                             </tr>

@@ -27,10 +27,10 @@ Public Class PageClient
         Return Remember(Http.GetStringAsync(PagePath).Result)
     End Function
 
-    ' Posts the page back with its own state, the search fields and either btnSearch or a grid event;
-    ' async posts as the UpdatePanel does.
+    ' Posts the page back, as the UpdatePanel does, with its own state, the search fields and either
+    ' btnSearch or a grid event.
     Public Function PostBack(ByVal fromDate As String, ByVal toDate As String, ByVal location As String, ByVal pageHeight As String,
-                             Optional ByVal eventArgument As String = Nothing, Optional ByVal async As Boolean = True) As String
+                             Optional ByVal eventArgument As String = Nothing) As String
         Dim fields As New Dictionary(Of String, String)(_hidden)
         fields("txtRequestedDate") = fromDate
         fields("txtToDate") = toDate
@@ -38,14 +38,14 @@ Public Class PageClient
         fields("hidHeight") = pageHeight
         If eventArgument Is Nothing Then
             fields("btnSearch") = "Search"
-            If async Then fields("ScriptManager1") = "UpdatePanel1|btnSearch"
+            fields("ScriptManager1") = "UpdatePanel1|btnSearch"
         Else
             fields("__EVENTTARGET") = "GrdDepCleaning"
             fields("__EVENTARGUMENT") = eventArgument
-            If async Then fields("ScriptManager1") = "UpdatePanel1|GrdDepCleaning"
+            fields("ScriptManager1") = "UpdatePanel1|GrdDepCleaning"
         End If
-        If async Then fields("__ASYNCPOST") = "true"
-        Using response = Post(PagePath, fields, async)
+        fields("__ASYNCPOST") = "true"
+        Using response = Post(PagePath, fields, True)
             Return Remember(response.Content.ReadAsStringAsync().Result)
         End Using
     End Function

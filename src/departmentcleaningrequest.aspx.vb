@@ -139,15 +139,9 @@ Partial Class HK_DepartmentCleaningRequest
                     End If
 
                 Case "LocationCode"
-                    dtBlock = hrBLL.GetLocationDet(paramData("sFilter"))
-                    sMessage.AppendLine("<Ul>")
-                    For Each dr As DataRow In dtBlock.Rows
-                        sMessage.AppendLine("<li><a href=""javascript:InsertLocationDetails('" & dr("HLC_LOCATION").ToString.Replace("'", "\'") & "','" & dr("HLC_CODE") & "');"">" & Regex.Replace(dr("HLC_LOCATION").ToString, Regex.Escape(paramData("sFilter")), "<span style='color:red'>" + paramData("sFilter").ToString + "</span>", RegexOptions.IgnoreCase) & "</a></li>")
-                    Next
-                    If dtBlock.Rows.Count = 0 Then
-                        sMessage.AppendLine("<li><a><span style='color:red'>No Data Found</span></a></li>")
-                    End If
-                    sMessage.AppendLine("</Ul>")
+                    sMessage.Append(LookupList(hrBLL.GetLocationDet(paramData("sFilter")), "HLC_LOCATION", "HLC_CODE", "InsertLocationDetails", paramData("sFilter")))
+                Case "NursingStationCode"
+                    sMessage.Append(LookupList(hrBLL.GetNursingStationDet(paramData("sFilter")), "NSC_DESC", "NSC_CODE", "InsertNursingStationDetails", paramData("sFilter")))
 
             End Select
             str = sMessage.ToString
@@ -159,6 +153,20 @@ Partial Class HK_DepartmentCleaningRequest
             str = 0
         End Try
         Return str
+    End Function
+
+    ' LoadAjax's list of the rows' sText, the typed sFilter in red, each item calling sInsertFunction with its sText and sCode.
+    Private Shared Function LookupList(dtBlock As DataTable, sText As String, sCode As String, sInsertFunction As String, sFilter As String) As String
+        Dim sMessage As New StringBuilder
+        sMessage.AppendLine("<Ul>")
+        For Each dr As DataRow In dtBlock.Rows
+            sMessage.AppendLine("<li><a href=""javascript:" & sInsertFunction & "('" & dr(sText).ToString.Replace("'", "\'") & "','" & dr(sCode) & "');"">" & Regex.Replace(dr(sText).ToString, Regex.Escape(sFilter), "<span style='color:red'>" + sFilter + "</span>", RegexOptions.IgnoreCase) & "</a></li>")
+        Next
+        If dtBlock.Rows.Count = 0 Then
+            sMessage.AppendLine("<li><a><span style='color:red'>No Data Found</span></a></li>")
+        End If
+        sMessage.AppendLine("</Ul>")
+        Return sMessage.ToString
     End Function
 
     Protected Sub Page_Load(sender As Object, e As System.EventArgs) Handles Me.Load

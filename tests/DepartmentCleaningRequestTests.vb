@@ -126,16 +126,20 @@ Public Class DepartmentCleaningRequestTests
     End Sub
 
     <Fact>
-    Public Sub LoadAjaxListsTheLocationsThatHoldTheTypedText()
+    Public Sub LoadAjaxListsTheLocationsAndNursingStationsThatHoldTheTypedText()
         Dim client As New PageClient("J7")
-        Dim locations As Func(Of String, String) =
-            Function(filter) client.CallMethod("LoadAjax", New Dictionary(Of String, String) From {{"Type", "LocationCode"}, {"sFilter", filter}, {"sNsCode", ""}})
+        Dim lookup As Func(Of String, String, String) =
+            Function(type, filter) client.CallMethod("LoadAjax", New Dictionary(Of String, String) From {{"Type", type}, {"sFilter", filter}, {"sNsCode", ""}})
 
-        Dim found As String = locations("lob")
+        Dim found As String = lookup("LocationCode", "lob")
         Assert.Equal(1, Regex.Matches(found, "<li>").Count)
         Assert.Contains("<a href=""javascript:InsertLocationDetails('MAIN LOBBY','HL01');"">MAIN <span style='color:red'>lob</span>BY</a>", found)
+        Assert.Contains("No Data Found", lookup("LocationCode", "ZZ"))
 
-        Assert.Contains("No Data Found", locations("ZZ"))
+        Dim stations As String = lookup("NursingStationCode", "surg")
+        Assert.Equal(1, Regex.Matches(stations, "<li>").Count)
+        Assert.Contains("<a href=""javascript:InsertNursingStationDetails('SURGICAL WARD','NS02');""><span style='color:red'>surg</span>ICAL WARD</a>", stations)
+        Assert.Contains("No Data Found", lookup("NursingStationCode", "ZZ"))
     End Sub
 
     <Fact>

@@ -57,6 +57,13 @@ Namespace Cylaza.Sysatro.CAS.Core
                         New NpgsqlParameter("filter", If(sFilter, "")))
         End Function
 
+        ' Nursing stations whose name holds sFilter.
+        Public Function GetNursingStationDet(ByVal sFilter As String) As DataTable
+            Return Fill("SELECT NSC_DESC AS ""NSC_DESC"", NSC_CODE AS ""NSC_CODE"" FROM NURSTATION " &
+                        " WHERE UPPER(NSC_DESC) LIKE '%' || UPPER(@filter) || '%' ORDER BY NSC_DESC",
+                        New NpgsqlParameter("filter", If(sFilter, "")))
+        End Function
+
         ' The code of a request of the same hospital still pending for the same location or bed, else "".
         Public Function SearchPreviousRequest(ByVal dto As CleaningRequestDto) As String
             Dim dt As DataTable = Fill("SELECT HKC_CODE FROM HK_CLEANING WHERE MH_CODE = @mhcode AND STATUS = 'P' " &

@@ -19,7 +19,7 @@ function CancelRequest() {
     $('#btnAddReq').show();
     $('#txtSaveLocationReq, #hidSaveLocationCodeReq, #txtSaveNursingStationReq, #hidSaveNursingStationCodeReq, #txtSaveBedReq, #hidSaveBedCodeReq, #txtRemarks').val('');
     $('#chkLowPriority, #chkHighPriority').prop('checked', false);
-    $('#BedCodeList, #LocationCodeList').remove();
+    $('#BedCodeList, #LocationCodeList, #NursingStationCodeList').remove();
 }
 
 function CallPageMethod(name, paramData, done) {
@@ -31,12 +31,14 @@ function CallPageMethod(name, paramData, done) {
     });
 }
 
-// Shows LoadAjax's list of the given Type under the box.
+// Shows LoadAjax's list of the given Type under the box, while the box still holds the text it was asked for.
 function LoadList(box, type) {
-    CallPageMethod('LoadAjax', { Type: type, sFilter: $(box).val(), sNsCode: $('#hidSaveNursingStationCodeReq').val() }, function (list) {
+    var filter = $(box).val();
+    CallPageMethod('LoadAjax', { Type: type, sFilter: filter, sNsCode: $('#hidSaveNursingStationCodeReq').val() }, function (list) {
+        if ($(box).val() !== filter) return;
         $('#' + type + 'List').remove();
         $('<div>', { id: type + 'List', css: { position: 'absolute', zIndex: 100, background: '#fff', border: '1px solid #999' } })
-            .html(list).insertAfter(box);
+            .html(list).insertAfter(box).offset({ top: $(box).offset().top + $(box).outerHeight(), left: $(box).offset().left });
     });
 }
 
@@ -44,6 +46,12 @@ function InsertBedDetails(bedNo, bedCode) {
     $('#txtSaveBedReq').val(bedNo);
     $('#hidSaveBedCodeReq').val(bedCode);
     $('#BedCodeList').remove();
+}
+
+function InsertNursingStationDetails(name, code) {
+    $('#txtSaveNursingStationReq').val(name);
+    $('#hidSaveNursingStationCodeReq').val(code);
+    $('#NursingStationCodeList').remove();
 }
 
 function InsertLocationDetails(name, code) {
@@ -81,7 +89,8 @@ $(document)
     .on('click', '#btnCancelSave', CancelRequest)
     .on('click', '#btajaxsave', function (e) { e.preventDefault(); SaveRequest(); })
     .on('input', '#txtSaveBedReq', function () { $('#hidSaveBedCodeReq').val(''); LoadList(this, 'BedCode'); })
-    .on('input', '#txtSaveLocationReq', function () { $('#hidSaveLocationCodeReq').val(''); LoadList(this, 'LocationCode'); });
+    .on('input', '#txtSaveLocationReq', function () { $('#hidSaveLocationCodeReq').val(''); LoadList(this, 'LocationCode'); })
+    .on('input', '#txtSaveNursingStationReq', function () { $('#hidSaveNursingStationCodeReq').val(''); LoadList(this, 'NursingStationCode'); });
 
 $(function () {
     Todatepicker();

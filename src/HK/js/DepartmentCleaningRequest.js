@@ -36,9 +36,10 @@ function LoadList(box, type) {
     var filter = $(box).val();
     CallPageMethod('LoadAjax', { Type: type, sFilter: filter, sNsCode: $('#hidSaveNursingStationCodeReq').val() }, function (list) {
         if ($(box).val() !== filter) return;
+        var at = $(box).offset();
         $('#' + type + 'List').remove();
         $('<div>', { id: type + 'List', css: { position: 'absolute', zIndex: 100, background: '#fff', border: '1px solid #999' } })
-            .html(list).insertAfter(box).offset({ top: $(box).offset().top + $(box).outerHeight(), left: $(box).offset().left });
+            .html(list).insertAfter(box).offset({ top: at.top + $(box).outerHeight(), left: at.left });
     });
 }
 

@@ -84,6 +84,9 @@ Partial Class HK_DepartmentCleaningRequest
 
 
         Catch ex As Exception
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message &
+                                 " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
             dtBlock.Dispose()
         Finally
             dtBlock.Dispose()
@@ -126,7 +129,7 @@ Partial Class HK_DepartmentCleaningRequest
                         sMessage.AppendLine("<Ul>")
                     End If
                     For Each dr As DataRow In dtBlock.Rows
-                        sMessage.AppendLine("<li><a href=""javascript:InsertBedDetails('" & dr("BDC_NO").ToString.Replace("''", "'") & "','" & dr("BD_CODE") & "');"">" & Regex.Replace(dr("BDC_NO").ToString, paramData("sFilter").Replace(".", "\."), "<span style='color:red'>" + paramData("sFilter").ToString + "</span>", RegexOptions.IgnoreCase) & "</a></li>")
+                        sMessage.AppendLine("<li><a href=""javascript:InsertBedDetails('" & ScriptText(dr("BDC_NO").ToString.Replace("''", "'")) & "','" & ScriptText(dr("BD_CODE").ToString) & "');"">" & Highlight(dr("BDC_NO").ToString, paramData("sFilter")) & "</a></li>")
                     Next
                     If dtBlock.Rows.Count > 0 Then
                         sMessage.AppendLine("</Ul>")
@@ -160,13 +163,23 @@ Partial Class HK_DepartmentCleaningRequest
         Dim sMessage As New StringBuilder
         sMessage.AppendLine("<Ul>")
         For Each dr As DataRow In dtBlock.Rows
-            sMessage.AppendLine("<li><a href=""javascript:" & sInsertFunction & "('" & dr(sText).ToString.Replace("'", "\'") & "','" & dr(sCode) & "');"">" & Regex.Replace(dr(sText).ToString, Regex.Escape(sFilter), "<span style='color:red'>" + sFilter + "</span>", RegexOptions.IgnoreCase) & "</a></li>")
+            sMessage.AppendLine("<li><a href=""javascript:" & sInsertFunction & "('" & ScriptText(dr(sText).ToString) & "','" & ScriptText(dr(sCode).ToString) & "');"">" & Highlight(dr(sText).ToString, sFilter) & "</a></li>")
         Next
         If dtBlock.Rows.Count = 0 Then
             sMessage.AppendLine("<li><a><span style='color:red'>No Data Found</span></a></li>")
         End If
         sMessage.AppendLine("</Ul>")
         Return sMessage.ToString
+    End Function
+
+    ' s as the text of a JavaScript string in a javascript: link's double-quoted href.
+    Private Shared Function ScriptText(s As String) As String
+        Return HttpUtility.HtmlAttributeEncode(HttpUtility.JavaScriptStringEncode(s).Replace("%", "%25"))
+    End Function
+
+    ' sText as HTML, each place that holds sFilter (in any case) showing sFilter in red.
+    Private Shared Function Highlight(sText As String, sFilter As String) As String
+        Return String.Join("<span style='color:red'>" & HttpUtility.HtmlEncode(sFilter) & "</span>", Regex.Split(sText, Regex.Escape(sFilter), RegexOptions.IgnoreCase).Select(Function(sPart) HttpUtility.HtmlEncode(sPart)))
     End Function
 
     Protected Sub Page_Load(sender As Object, e As System.EventArgs) Handles Me.Load
@@ -205,7 +218,7 @@ Partial Class HK_DepartmentCleaningRequest
     Protected Sub GrdDepCleaning_RowDataBound(sender As Object, e As GridViewRowEventArgs) Handles GrdDepCleaning.RowDataBound
 
     End Sub
-    <System.Web.Services.WebMethod()> Public Shared Function GetSaved(paramData As Dictionary(Of String, String)) As Dictionary(Of String, String)
+    <System.Web.Services.WebMethod(EnableSession:=True)> Public Shared Function GetSaved(paramData As Dictionary(Of String, String)) As Dictionary(Of String, String)
         Dim dObj As New Dictionary(Of String, String)
         Dim cleanreqDTO As New CleaningRequestDto
         Dim hkBLL As New HouseKeepingBLL
@@ -225,13 +238,15 @@ Partial Class HK_DepartmentCleaningRequest
         Try
             If Not String.IsNullOrEmpty(paramData("rDate").Trim) Then
 
-                _genFuns.ConvertToDate(paramData("rDate").Trim, reqDate, "dd/MM/yyyy hh:mm tt")
+                If Not _genFuns.ConvertToDate(paramData("rDate").Trim, reqDate, "dd/MM/yyyy hh:mm tt") Then
+                    Throw New Exception("Invalid request date format")
+                End If
             Else
                 dObj.Add("STATUS", "0")
                 Return dObj
             End If
-            hoCode = paramData("hoCode")
-            uscode = paramData("usCode")
+            hoCode = HttpContext.Current.Session("HoCode").ToString.Trim()
+            uscode = HttpContext.Current.Session("UserCode").ToString()
             loCode = paramData("loCode")
             bdCode = paramData("bdCode")
             remarks = paramData("rMark")

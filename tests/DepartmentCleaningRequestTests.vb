@@ -58,6 +58,9 @@ Public Class DepartmentCleaningRequestTests
         Assert.Contains(bed, byDates(1))
         Assert.Contains("SURGICAL WARD / SW-102", byDates(1))
         Assert.Matches("style=""[^""]*color:green;"">\s*<span[^>]*lblPriority[^>]*>Low<", byDates(1))
+
+        client.Save("J3", New DateTime(2001, 2, 10, 9, 0, 0), "", "BD9901", Remark())
+        Assert.Contains(">MEDICAL WARD / O&#39;&lt;B&gt;-1<", PageClient.GridRows(client.PostBack("01/02/2001", "28/02/2001", "", "")).Single())
     End Sub
 
     <Fact>
@@ -67,6 +70,7 @@ Public Class DepartmentCleaningRequestTests
 
         Dim reversed As String = client.PostBack("02/01/2000", "01/01/2000", "", "")
         Assert.Contains("ShowError('Warning','To Date Should Be Grater Than From Date')", reversed)
+        Assert.Contains("ShowError('Error','Invalid from date format');", client.PostBack("31/02/2000", "01/03/2000", "", ""))
 
         Dim empty As String = client.PostBack("01/01/2000", "02/01/2000", "", "")
         Assert.Empty(PageClient.GridRows(empty))
@@ -95,6 +99,8 @@ Public Class DepartmentCleaningRequestTests
 
         Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 10, 0, 0), "HL02", "", location)("STATUS"))
         Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 11, 0, 0), "HL02", "", Remark())("PENDING"))
+        Assert.Equal("1", client.Save("OTHER", New DateTime(2003, 6, 1, 11, 0, 0), "HL02", "", Remark())("PENDING"))
+        Assert.Equal("0", New PageClient().Save("J5", New DateTime(2003, 6, 1, 11, 0, 0), "HL01", "", Remark())("STATUS"))
         Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 12, 0, 0), "", "BD0101", bed)("STATUS"))
         Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 13, 0, 0), "", "BD0101", Remark())("PENDING"))
         Dim emptyDate = client.CallMethod("GetSaved", New Dictionary(Of String, String) From {{"rDate", ""}})
@@ -123,6 +129,8 @@ Public Class DepartmentCleaningRequestTests
         Assert.Contains("InsertBedDetails('SW-102','BD0202')", station)
 
         Assert.Contains("No Data Found", beds("ZZ", ""))
+
+        Assert.Contains("<a href=""javascript:InsertBedDetails('O\u0027\u003cB\u003e-1','BD9901');"">O<span style='color:red'>&#39;&lt;b&gt;</span>-1</a>", beds("'<b>", ""))
     End Sub
 
     <Fact>

@@ -65,6 +65,7 @@ Public Class PageClient
         Return json.Deserialize(Of Dictionary(Of String, Object))(answer)("d")
     End Function
 
+    ' Sends hoCode and usCode too, as any client may; the page takes the hospital and user from the session.
     Public Function Save(ByVal hoCode As String, ByVal reqDate As DateTime, ByVal loCode As String, ByVal bdCode As String,
                          ByVal remarks As String, Optional ByVal lowPriority As Boolean = False) As Dictionary(Of String, Object)
         Return CallMethod("GetSaved", New Dictionary(Of String, String) From {

@@ -705,7 +705,7 @@ Namespace ASP
         Public Sub __DataBinding__control29(ByVal sender As Object, ByVal e As EventArgs)
             Dim target As Label = CType(sender, Label)
             Dim Container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
-            target.Text = Convert.ToString(Me.Eval("LOCATIONTOCLEAN"), CultureInfo.CurrentCulture)
+            target.Text = HttpUtility.HtmlEncode(Convert.ToString(Me.Eval("LOCATIONTOCLEAN"), CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()>

@@ -160,7 +160,7 @@
                                                                             <asp:TemplateField HeaderText="Location To Clean" ItemStyle-HorizontalAlign="Left"
                                                                                 HeaderStyle-HorizontalAlign="Left" HeaderStyle-Width="14%" ItemStyle-Width="14%">
                                                                                 <ItemTemplate>
-                                    <asp:Label ID="lblLocaToClean" runat="server" Text='<%#Eval("LOCATIONTOCLEAN")%>'></asp:Label>
+                                    <asp:Label ID="lblLocaToClean" runat="server" Text='<%#:Eval("LOCATIONTOCLEAN")%>'></asp:Label>
                                 </ItemTemplate>
                                                                             </asp:TemplateField>
                                                                             <asp:TemplateField HeaderText="Requested By" ItemStyle-HorizontalAlign="Left" HeaderStyle-HorizontalAlign="Left"

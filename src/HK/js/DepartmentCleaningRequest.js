@@ -69,7 +69,7 @@ function SaveRequest() {
         return;
     }
     CallPageMethod('GetSaved', {
-        rDate: $('#txtReqDate').val(), hoCode: $('#hidhocode').val(), usCode: $('#hiduscode').val(), loCode: loCode, bdCode: bdCode,
+        rDate: $('#txtReqDate').val(), loCode: loCode, bdCode: bdCode,
         rMark: $('#txtRemarks').val(), pRior: $('#chkLowPriority').is(':checked') ? '1' : '0'
     }, function (answer) {
         if (answer.STATUS === '1') {

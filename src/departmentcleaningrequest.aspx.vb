@@ -18,10 +18,9 @@ Partial Class HK_DepartmentCleaningRequest
     End Sub
     Private Sub Search()
         Dim dtBlock As New DataTable
-        Dim hrBLL As New HouseKeepingBLL()
+        Dim hkBLL As New HouseKeepingBLL()
         Dim sSearchQ As String = ""
         Dim dtReqDateFrom, dtReqDateTo As DateTime
-        Dim datenow As DateTime = DateTime.Now.AddDays(-30)
         Try
 
             If txtRequestedDate.Value.Trim.Length > 0 AndAlso txtToDate.Value.Trim.Length > 0 Then
@@ -44,7 +43,7 @@ Partial Class HK_DepartmentCleaningRequest
                            "         or HK_LOCATIONS.HLC_LOCATION LIKE '%" & txtLocationToClean.Value.Trim.ToUpper.Replace("'", "''") & "%' " &
                             " or BED.BDC_NO like  '%" & txtLocationToClean.Value.Trim.ToUpper.Replace("'", "''") & "%'   )"
             End If
-            dtBlock = hrBLL.RetriveCleaningRequest(sSearchQ)
+            dtBlock = hkBLL.RetriveCleaningRequest(sSearchQ)
             If dtBlock.Rows.Count = 0 Then
                 GrdDepCleaning.DataSource = Nothing
                 GrdDepCleaning.DataBind()
@@ -80,51 +79,47 @@ Partial Class HK_DepartmentCleaningRequest
             End With
             RunScript("Todatepicker();", True)
             RunScript("$('#divRemarks').hide();", True)
-            RunScript("$('#divRemarks').hide();", True)
 
 
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message &
                                  " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
-            dtBlock.Dispose()
         Finally
             dtBlock.Dispose()
-            hrBLL = Nothing
+            hkBLL = Nothing
         End Try
 
     End Sub
 
 
 
-    Private Sub FousCahnge()
+    Private Sub FocusChange()
 
-        Dim _genFuns As New GenFunction
         If chkBed.Checked Then
 
-            _genFuns.RunScript(Me, "$('#divBed').show();", True)
-            _genFuns.RunScript(Me, "$('#divLocation').hide();", True)
+            _genFun.RunScript(Me, "$('#divBed').show();", True)
+            _genFun.RunScript(Me, "$('#divLocation').hide();", True)
 
         Else
 
-            _genFuns.RunScript(Me, "$('#divBed').hide();", True)
-            _genFuns.RunScript(Me, "$('#divLocation').show();", True)
+            _genFun.RunScript(Me, "$('#divBed').hide();", True)
+            _genFun.RunScript(Me, "$('#divLocation').show();", True)
 
         End If
     End Sub
     <System.Web.Services.WebMethod()> Public Shared Function LoadAjax(paramData As Dictionary(Of String, String)) As String
         Dim str As String
         Dim dtBlock As DataTable
-        Dim hrBLL As New HouseKeepingBLL()
+        Dim hkBLL As New HouseKeepingBLL()
 
         dtBlock = New DataTable
         Dim sMessage As New StringBuilder
-        sMessage.Append("")
         Try
 
             Select Case paramData("Type")
                 Case "BedCode"
-                    dtBlock = hrBLL.GetBedDet(paramData("sFilter"), paramData("sNsCode"), "")
+                    dtBlock = hkBLL.GetBedDet(paramData("sFilter"), paramData("sNsCode"), "")
                     If dtBlock.Rows.Count > 0 Then
                         sMessage.AppendLine("<Ul>")
                     End If
@@ -142,9 +137,9 @@ Partial Class HK_DepartmentCleaningRequest
                     End If
 
                 Case "LocationCode"
-                    sMessage.Append(LookupList(hrBLL.GetLocationDet(paramData("sFilter")), "HLC_LOCATION", "HLC_CODE", "InsertLocationDetails", paramData("sFilter")))
+                    sMessage.Append(LookupList(hkBLL.GetLocationDet(paramData("sFilter")), "HLC_LOCATION", "HLC_CODE", "InsertLocationDetails", paramData("sFilter")))
                 Case "NursingStationCode"
-                    sMessage.Append(LookupList(hrBLL.GetNursingStationDet(paramData("sFilter")), "NSC_DESC", "NSC_CODE", "InsertNursingStationDetails", paramData("sFilter")))
+                    sMessage.Append(LookupList(hkBLL.GetNursingStationDet(paramData("sFilter")), "NSC_DESC", "NSC_CODE", "InsertNursingStationDetails", paramData("sFilter")))
 
             End Select
             str = sMessage.ToString
@@ -232,8 +227,6 @@ Partial Class HK_DepartmentCleaningRequest
         Dim pRior As String = ""
         Dim reqDate As DateTime
 
-        Dim sMessage As String = ""
-
 
         Try
             If Not String.IsNullOrEmpty(paramData("rDate").Trim) Then
@@ -257,24 +250,24 @@ Partial Class HK_DepartmentCleaningRequest
                 .dtCleanedDate = reqDate
                 .MH_CODE = hoCode
                 .UserCode = uscode
-                If loCode = "".Trim Then
-                    .sCleanedLocation = "".Trim
+                If loCode = "" Then
+                    .sCleanedLocation = ""
                 Else
                     .sCleanedLocation = loCode.Trim
                 End If
 
-                If bdCode = "".Trim Then
-                    .sbedcode = "".Trim
+                If bdCode = "" Then
+                    .sbedcode = ""
                 Else
                     .sbedcode = bdCode.Trim
                 End If
 
 
                 .sRemarks = remarks.Trim.Replace("'", "").ToUpper
-                If pRior = "1".Trim Then
-                    .cPriority = "L".Trim
+                If pRior = "1" Then
+                    .cPriority = "L"
                 Else
-                    .cPriority = "F".Trim
+                    .cPriority = "F"
                 End If
 
             End With

@@ -1,7 +1,6 @@
 ' Stand-in for the larger program's sign-in, which this page does not own: a plain form that puts the
 ' hospital code and the user code it is given into the session (HoCode, UserCode) and returns to the
 ' page that sent the browser here. It checks no password. Served at ~/SignIn.aspx (Web.config).
-Imports System.Web
 Imports System.Web.SessionState
 
 Public Class SignInStandIn

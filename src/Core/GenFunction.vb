@@ -1,7 +1,6 @@
 Imports System.Configuration
 Imports System.Globalization
 Imports System.IO
-Imports System.Web
 Imports System.Web.UI
 
 Namespace Cylaza.Sysatro.CAS.Core

@@ -13,10 +13,10 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub OpeningThePageListsTheLastMonthsRequests()
-        Dim client As New PageClient("J1")
+        Dim client As New PageClient("LISTING")
         Dim recent As String = Remark(), older As String = Remark()
-        client.Save("J1", DateTime.Now, "HL01", "", recent)
-        client.Save("J1", DateTime.Now.AddMonths(-2), "HL02", "", older)
+        client.Save("LISTING", DateTime.Now, "HL01", "", recent)
+        client.Save("LISTING", DateTime.Now.AddMonths(-2), "HL02", "", older)
 
         Dim html As String = client.Open()
 
@@ -38,11 +38,11 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub SearchFiltersByLocationAndDatesAndColoursPriorityAndStatus()
-        Dim client As New PageClient("J3")
+        Dim client As New PageClient("SEARCH")
         Dim pharmacy As String = Remark(), bed As String = Remark(), outside As String = Remark()
-        client.Save("J3", New DateTime(2001, 3, 31, 17, 0, 0), "HL03", "", pharmacy)
-        client.Save("J3", New DateTime(2001, 3, 10, 9, 0, 0), "", "BD0202", bed, lowPriority:=True)
-        client.Save("J3", New DateTime(2001, 4, 1, 9, 0, 0), "HL04", "", outside)
+        client.Save("SEARCH", New DateTime(2001, 3, 31, 17, 0, 0), "HL03", "", pharmacy)
+        client.Save("SEARCH", New DateTime(2001, 3, 10, 9, 0, 0), "", "BD0202", bed, lowPriority:=True)
+        client.Save("SEARCH", New DateTime(2001, 4, 1, 9, 0, 0), "HL04", "", outside)
         client.Open()
 
         Dim byLocation As String = client.PostBack("01/03/2001", "31/03/2001", "pharm", "")
@@ -59,13 +59,13 @@ Public Class DepartmentCleaningRequestTests
         Assert.Contains("SURGICAL WARD / SW-102", byDates(1))
         Assert.Matches("style=""[^""]*color:green;"">\s*<span[^>]*lblPriority[^>]*>Low<", byDates(1))
 
-        client.Save("J3", New DateTime(2001, 2, 10, 9, 0, 0), "", "BD9901", Remark())
+        client.Save("SEARCH", New DateTime(2001, 2, 10, 9, 0, 0), "", "BD9901", Remark())
         Assert.Contains(">MEDICAL WARD / O&#39;&lt;B&gt;-1<", PageClient.GridRows(client.PostBack("01/02/2001", "28/02/2001", "", "")).Single())
     End Sub
 
     <Fact>
     Public Sub SearchWithFromDateAfterToDateWarnsAndWithoutRowsSaysNoDataFound()
-        Dim client As New PageClient("J3B")
+        Dim client As New PageClient("WARNINGS")
         client.Open()
 
         Dim reversed As String = client.PostBack("02/01/2000", "01/01/2000", "", "")
@@ -79,11 +79,11 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub ThePagerShowsTheSecondPage()
-        Dim client As New PageClient("J4")
+        Dim client As New PageClient("PAGER")
         Dim remarks As String() = {Remark(), Remark(), Remark()}
-        client.Save("J4", New DateTime(2002, 5, 3), "HL01", "", remarks(0))
-        client.Save("J4", New DateTime(2002, 5, 2), "HL02", "", remarks(1))
-        client.Save("J4", New DateTime(2002, 5, 1), "HL03", "", remarks(2))
+        client.Save("PAGER", New DateTime(2002, 5, 3), "HL01", "", remarks(0))
+        client.Save("PAGER", New DateTime(2002, 5, 2), "HL02", "", remarks(1))
+        client.Save("PAGER", New DateTime(2002, 5, 1), "HL03", "", remarks(2))
         client.Open()
 
         Assert.Equal(2, PageClient.GridRows(client.PostBack("01/05/2002", "31/05/2002", "", "2")).Count)
@@ -94,15 +94,15 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub GetSavedStoresARequestAndRefusesAnotherWhileItIsPending()
-        Dim client As New PageClient("J5")
+        Dim client As New PageClient("SAVING")
         Dim location As String = Remark(), bed As String = Remark()
 
-        Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 10, 0, 0), "HL02", "", location)("STATUS"))
-        Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 11, 0, 0), "HL02", "", Remark())("PENDING"))
+        Assert.Equal("1", client.Save("SAVING", New DateTime(2003, 6, 1, 10, 0, 0), "HL02", "", location)("STATUS"))
+        Assert.Equal("1", client.Save("SAVING", New DateTime(2003, 6, 1, 11, 0, 0), "HL02", "", Remark())("PENDING"))
         Assert.Equal("1", client.Save("OTHER", New DateTime(2003, 6, 1, 11, 0, 0), "HL02", "", Remark())("PENDING"))
-        Assert.Equal("0", New PageClient().Save("J5", New DateTime(2003, 6, 1, 11, 0, 0), "HL01", "", Remark())("STATUS"))
-        Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 12, 0, 0), "", "BD0101", bed)("STATUS"))
-        Assert.Equal("1", client.Save("J5", New DateTime(2003, 6, 1, 13, 0, 0), "", "BD0101", Remark())("PENDING"))
+        Assert.Equal("0", New PageClient().Save("SAVING", New DateTime(2003, 6, 1, 11, 0, 0), "HL01", "", Remark())("STATUS"))
+        Assert.Equal("1", client.Save("SAVING", New DateTime(2003, 6, 1, 12, 0, 0), "", "BD0101", bed)("STATUS"))
+        Assert.Equal("1", client.Save("SAVING", New DateTime(2003, 6, 1, 13, 0, 0), "", "BD0101", Remark())("PENDING"))
         Dim emptyDate = client.CallMethod("GetSaved", New Dictionary(Of String, String) From {{"rDate", ""}})
         Assert.Equal("0", emptyDate("STATUS"))
 
@@ -116,7 +116,7 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub LoadAjaxListsTheBedsThatHoldTheTypedText()
-        Dim client As New PageClient("J6")
+        Dim client As New PageClient("BEDS")
         Dim beds As Func(Of String, String, String) =
             Function(filter, nsCode) client.CallMethod("LoadAjax", New Dictionary(Of String, String) From {{"Type", "BedCode"}, {"sFilter", filter}, {"sNsCode", nsCode}})
 
@@ -135,7 +135,7 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub LoadAjaxListsTheLocationsAndNursingStationsThatHoldTheTypedText()
-        Dim client As New PageClient("J7")
+        Dim client As New PageClient("LOOKUPS")
         Dim lookup As Func(Of String, String, String) =
             Function(type, filter) client.CallMethod("LoadAjax", New Dictionary(Of String, String) From {{"Type", type}, {"sFilter", filter}, {"sNsCode", ""}})
 
@@ -152,11 +152,11 @@ Public Class DepartmentCleaningRequestTests
 
     <Fact>
     Public Sub AFailingPageMethodIsLoggedAndAnsweredWithZero()
-        Dim client As New PageClient("J8")
+        Dim client As New PageClient("FAILURES")
         Dim log As String = Path.Combine(RepositoryRoot(), "src", "App_Data", "HouseKeeping.log")
         Dim before As Long = If(File.Exists(log), New FileInfo(log).Length, 0)
 
-        Assert.Equal("0", client.Save("J8", DateTime.Now, "NO-SUCH", "", Remark())("STATUS"))
+        Assert.Equal("0", client.Save("FAILURES", DateTime.Now, "NO-SUCH", "", Remark())("STATUS"))
         Assert.Equal("0", client.CallMethod("LoadAjax", New Dictionary(Of String, String) From {{"Type", "BedCode"}, {"sFilter", "MW"}}))
 
         Dim written As String = File.ReadAllText(log).Substring(CInt(before))

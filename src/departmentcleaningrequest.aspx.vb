@@ -217,7 +217,7 @@ Partial Class HK_DepartmentCleaningRequest
         Dim dObj As New Dictionary(Of String, String)
         Dim cleanreqDTO As New CleaningRequestDto
         Dim hkBLL As New HouseKeepingBLL
-        Dim _genFuns As New GenFunction()
+        Dim _genFun As New GenFunction()
         Dim hoCode As String = ""
         Dim succes As Boolean
         Dim uscode As String = ""
@@ -231,7 +231,7 @@ Partial Class HK_DepartmentCleaningRequest
         Try
             If Not String.IsNullOrEmpty(paramData("rDate").Trim) Then
 
-                If Not _genFuns.ConvertToDate(paramData("rDate").Trim, reqDate, "dd/MM/yyyy hh:mm tt") Then
+                If Not _genFun.ConvertToDate(paramData("rDate").Trim, reqDate, "dd/MM/yyyy hh:mm tt") Then
                     Throw New Exception("Invalid request date format")
                 End If
             Else
@@ -288,7 +288,7 @@ Partial Class HK_DepartmentCleaningRequest
 
             Return dObj
         Catch ex As Exception
-            _genFuns.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message &
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message &
                            " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             dObj.Add("STATUS", "0")
             Return dObj
